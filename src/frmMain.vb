@@ -908,7 +908,7 @@ Public Class frmMain
         End Try
     End Sub
 
-    Private Sub DonateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Friend Sub DonateToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Try
             Process.Start("http://www.vendor.example/thanks.php?name=The Hat")
         Catch ex As Exception
