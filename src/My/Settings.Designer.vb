@@ -45,8 +45,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming)>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property lastlist() As Global.System.Collections.Specialized.StringCollection
             Get
                 Return CType(Me("lastlist"),Global.System.Collections.Specialized.StringCollection)
@@ -58,7 +57,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property pickmute() As Boolean
             Get
@@ -71,7 +69,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("")>  _
         Public Property lastlistloaded() As String
             Get
@@ -84,7 +81,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("3")>  _
         Public Property version() As Double
             Get
@@ -97,7 +93,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property versionnew() As Boolean
             Get
@@ -110,7 +105,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property shaky() As Boolean
             Get
@@ -123,7 +117,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property flashy() As Boolean
             Get
@@ -136,7 +129,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property noisy() As Boolean
             Get
@@ -148,8 +140,7 @@ Namespace My
         End Property
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
-         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming)>  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Property savedlists() As Global.System.Collections.Specialized.StringCollection
             Get
                 Return CType(Me("savedlists"),Global.System.Collections.Specialized.StringCollection)
@@ -161,7 +152,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property picktheme() As Integer
             Get
@@ -174,7 +164,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property DisableInitialAnim() As Boolean
             Get
@@ -187,7 +176,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property DisableExtraAnim() As Boolean
             Get
@@ -200,7 +188,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property shufflesound() As Integer
             Get
@@ -213,7 +200,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property autoupdate() As Boolean
             Get
@@ -226,7 +212,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("False")>  _
         Public Property nnodonate() As Boolean
             Get
@@ -239,7 +224,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("0")>  _
         Public Property runcount() As Integer
             Get
@@ -252,7 +236,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property firstrun() As Boolean
             Get
@@ -265,7 +248,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("True")>  _
         Public Property autoloadlist() As Boolean
             Get
@@ -278,7 +260,6 @@ Namespace My
         
         <Global.System.Configuration.UserScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.SettingsManageabilityAttribute(Global.System.Configuration.SettingsManageability.Roaming),  _
          Global.System.Configuration.DefaultSettingValueAttribute("13")>  _
         Public Property drawfontsz() As Integer
             Get
