@@ -97,8 +97,14 @@ Public Class frmMain
         End If
 
         ' Reset runs after Upgrade, so /reset wins. Option Compare Text makes the match
-        ' case-insensitive, but any extra argument text prevents a match.
-        If Command() = LCase("/reset") Then My.Settings.Reset()
+        ' case-insensitive, but any extra argument text prevents a match. Each setting is set back
+        ' to its default and saved, since Mono's Settings.Reset reloads the saved values.
+        If Command() = LCase("/reset") Then
+            For Each p As System.Configuration.SettingsProperty In My.Settings.Properties
+                My.Settings(p.Name) = New System.Configuration.SettingsPropertyValue(p).PropertyValue
+            Next
+            My.Settings.Save()
+        End If
 
         ' Preview key presses so we can hilight the buttons on mouseenter event.
         Me.KeyPreview = True

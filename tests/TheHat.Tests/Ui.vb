@@ -131,11 +131,13 @@ Public Module Ui
     ''' <summary>A fresh main window, shown, with the settings at their defaults and no saved lists.</summary>
     Public Function NewMain(Optional setup As Action = Nothing) As frmMain
         My.MyProject.Forms.frmMain = Nothing
-        My.Settings.Reset()
+        For Each d In {"config", "data"}
+            If IO.Directory.Exists(IO.Path.Combine(Work, d)) Then IO.Directory.Delete(IO.Path.Combine(Work, d), True)
+        Next
+        My.Settings.Reload()
         My.Settings.autoupdate = False
         My.Settings.nnodonate = True
         My.Settings.firstrun = False
-        If IO.Directory.Exists(IO.Path.Combine(Work, "config")) Then IO.Directory.Delete(IO.Path.Combine(Work, "config"), True)
         If setup IsNot Nothing Then setup()
         My.Settings.Save()
         Dim m = My.MyProject.Forms.frmMain
