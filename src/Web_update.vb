@@ -27,6 +27,11 @@ Friend Class Web_update
             ' so no update is offered.
             System.Version.TryParse(nwversion, nversion)
             If iversion.CompareTo(nversion) < 0 Then
+                ' The opt-out box shows only on the automatic check, and once ticked it silences that check.
+                If Not (auto And My.Settings.updatemsgnoshow) Then
+                    noupdate.startup = auto
+                    noupdate.ShowDialog()
+                End If
                 newversion.lbliversion.Text = "Installed version: " & iversion.ToString
                 newversion.lblnversion.Text = "New version: " & nwversion
                 newversion.ShowDialog()

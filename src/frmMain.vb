@@ -570,7 +570,7 @@ Public Class frmMain
 
     End Sub
 
-    Private Sub renamelist(ByVal list As ToolStripMenuItem)
+    Friend Sub renamelist(ByVal list As ToolStripMenuItem)
 
         Dim newname As String
         ' Repeats until the name is blank (which cancels) or not used by another list. Keeping the

@@ -42,7 +42,13 @@ Public Class frmmanagelists
         End With
     End Sub
 
+    'Renames the selected list through the main window, then shows the name it ended up with.
     Private Sub tsbedit_Click(sender As System.Object, e As System.EventArgs) Handles tsbedit.Click
-
+        If lblist.SelectedItems.Count = 0 Then Exit Sub
+        With frmMain.LoadSavedListToolStripMenuItem.DropDownItems
+            Dim i As Integer = .IndexOfKey(lblist.SelectedItem.ToString)
+            frmMain.renamelist(CType(.Item(i), ToolStripMenuItem))
+            lblist.Items(lblist.SelectedIndex) = .Item(i).Text
+        End With
     End Sub
 End Class

@@ -15,6 +15,7 @@ Public Module Ui
     Private ReadOnly answers As New Queue(Of Action(Of Form))
     Private ReadOnly handled As New HashSet(Of Form)
     Private failure As Exception
+    Private stuck As Boolean
 
     Private Sub Start()
         ' Saved lists and settings go to a folder of this run's own.
@@ -51,7 +52,10 @@ Public Module Ui
                     If failure Is Nothing Then failure = ex
                 End Try
             End Sub))
-        If Not result.AsyncWaitHandle.WaitOne(120000) Then Throw New TimeoutException("The test body did not finish.")
+        If stuck OrElse Not result.AsyncWaitHandle.WaitOne(60000) Then
+            stuck = True
+            Throw New TimeoutException("The UI thread is still busy with this or an earlier test.")
+        End If
         If failure IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(failure).Throw()
         Assert.True(answers.Count = 0, answers.Count & " expected dialog(s) never opened.")
     End Sub
@@ -70,17 +74,24 @@ Public Module Ui
         Next
         If dlg Is Nothing Then Return
         handled.Add(dlg)
+        AddHandler dlg.VisibleChanged, Sub(s, a) If Not dlg.Visible Then handled.Remove(dlg)
         If answers.Count = 0 Then
             If failure Is Nothing Then failure = New Exception("Unexpected dialog """ & dlg.Text & """.")
             dlg.DialogResult = DialogResult.Cancel
             Return
         End If
-        ' A handler may wait and open dialogs of its own; later ticks answer those.
+        ' A timer does not tick while its own handler runs, so a handler that opens dialogs of its
+        ' own gets a timer of its own to answer them.
+        Dim nested As New Windows.Forms.Timer With {.Interval = 50}
+        AddHandler nested.Tick, AddressOf AnswerOpenDialog
+        nested.Start()
         Try
             answers.Dequeue()(dlg)
         Catch ex As Exception
             If failure Is Nothing Then failure = ex
             If dlg.Visible Then dlg.DialogResult = DialogResult.Cancel
+        Finally
+            nested.Dispose()
         End Try
     End Sub
 
@@ -144,4 +155,17 @@ Public Module Ui
         m.Show()
         Return m
     End Function
+    ''' <summary>Runs action as if Shift were held: Mono's X11 driver keeps the key states in a table.</summary>
+    Public Sub HoldShift(action As Action)
+        Dim flags = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static Or Reflection.BindingFlags.Instance
+        Dim x11 = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+        Dim keyboard = x11.GetField("Keyboard", flags).GetValue(Nothing)
+        Dim keys = DirectCast(keyboard.GetType().GetField("key_state_table", flags).GetValue(keyboard), Byte())
+        keys(&H10) = &H80
+        Try
+            action()
+        Finally
+            keys(&H10) = 0
+        End Try
+    End Sub
 End Module
