@@ -1,7 +1,6 @@
 Imports System.IO
 
 Public Class StartTests
-    Private Shared ReadOnly Root As String = Path.GetFullPath(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "..", "..", "..", "..", ".."))
 
     ''' <summary>Starts the program as the README does, with its own settings folder.</summary>
     Private Shared Function StartProgram(home As String, args As String) As Process

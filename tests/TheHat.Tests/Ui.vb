@@ -9,6 +9,7 @@ Imports System.Threading
 ''' test, so nothing hangs.
 ''' </summary>
 Public Module Ui
+    Public ReadOnly Root As String = IO.Path.GetFullPath(IO.Path.Combine(IO.Path.GetDirectoryName(GetType(Ui).Assembly.Location), "..", "..", "..", "..", ".."))
     Public ReadOnly Work As String = IO.Path.Combine(IO.Path.GetTempPath(), "thehat-tests-" & Process.GetCurrentProcess().Id)
     Private uithread As Thread
     Private host As Form
