@@ -675,6 +675,7 @@ Public Class frmHat
     End Sub
 
     Private Sub listprintdlg_Load(sender As Object, e As EventArgs) Handles listprintdlg.Load
+        HandOnPrintButton(listprintdlg)
     End Sub
     ''' <summary>
     ''' All rows are drawn on one page, 30 units apart from the top margin, in hundredths of an

@@ -518,6 +518,10 @@ Public Class frmMain
         End If
     End Sub
 
+    Private Sub listprintdlg_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles listprintdlg.Load
+        HandOnPrintButton(listprintdlg)
+    End Sub
+
     ''' <summary>
     ''' Draws "position. name" at 30 units (hundredths of an inch) per line, all on one page because
     ''' HasMorePages is never set. A 9-inch-tall margin area fits 30 lines.
