@@ -265,7 +265,7 @@ Public Class frmHat
             ElseIf I = System.Convert.ToInt32(numnames) Then
                 nms.Append("and " & names(num).ToString)
             Else
-                If nud.Value = 2 Then
+                If numnames = 2 Then
                     nms.Append(names(num).ToString & " ")
                 Else
                     nms.Append(names(num).ToString & ", ")
