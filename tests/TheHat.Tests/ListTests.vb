@@ -6,14 +6,6 @@ Public Class ListTests
         Return Path.Combine(Ui.Work, "config", "HatLists", name & ".lst")
     End Function
 
-    Private Shared Function WithNames(ParamArray names() As String) As frmMain
-        Dim m = NewMain()
-        For Each n In names
-            m.lvaddname(n, m.lvnames.Items.Count)
-        Next
-        Return m
-    End Function
-
     Private Shared Sub Save(m As frmMain, name As String)
         Ui.Answer(TypeIn(name))
         m.SaveListAsToolStripMenuItem.PerformClick()
@@ -34,7 +26,7 @@ Public Class ListTests
 
                    m.lvnames.Items.Clear()
                    m.LoadSavedListToolStripMenuItem.DropDownItems(0).PerformClick()
-                   Assert.Equal({"Ann", "Bo", "Cy"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bo", "Cy"}, Names(m))
                    Assert.Equal("List: Class 3/B", m.Panel1.Text)
                    Assert.Equal("3 items", m.Panel2.Text)
                End Sub)
@@ -145,7 +137,7 @@ Public Class ListTests
                    Ui.Answer(Press("List Changed", "Yes"))
                    m.LoadSavedListToolStripMenuItem.DropDownItems("A").PerformClick()
                    Assert.Equal({"Bo", "Cy"}, File.ReadAllLines(ListFile("B")))
-                   Assert.Equal({"Ann", "Bo"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bo"}, Names(m))
                    Assert.Equal("List: A", m.Panel1.Text)
                End Sub)
     End Sub
@@ -159,7 +151,7 @@ Public Class ListTests
                    m = My.MyProject.Forms.frmMain
                    m.Show()
                    Assert.Equal({"Kept"}, Menu(m))
-                   Assert.Equal({"Ann", "Bo"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bo"}, Names(m))
                    Assert.Equal("List: Kept", m.Panel1.Text)
                End Sub)
     End Sub
@@ -181,7 +173,7 @@ Public Class ListTests
         Ui.Run(Sub()
                    Dim m = WithNames("Ann")
                    Range(m, 3, 6)
-                   Assert.Equal({"3", "4", "5", "6"}, StartTests.Names(m))
+                   Assert.Equal({"3", "4", "5", "6"}, Names(m))
                    Assert.Equal({"1", "2", "3", "4"}, m.lvnames.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
                    Assert.Equal("4 items", m.Panel2.Text)
                    Assert.False(m.listloaded)
@@ -193,10 +185,10 @@ Public Class ListTests
         Ui.Run(Sub()
                    Dim m = WithNames("Ann")
                    Range(m, 6, 3, Press("Invalid Range", "OK"))
-                   Assert.Equal({"Ann"}, StartTests.Names(m))
+                   Assert.Equal({"Ann"}, Names(m))
                    Ui.Answer(Sub(f) DirectCast(f, frmaddnumrange).Cancel_Button.PerformClick())
                    m.AddRangeOfNumbersToolStripMenuItem.PerformClick()
-                   Assert.Equal({"Ann"}, StartTests.Names(m))
+                   Assert.Equal({"Ann"}, Names(m))
                End Sub)
     End Sub
 End Class

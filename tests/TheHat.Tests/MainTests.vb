@@ -2,14 +2,6 @@ Imports System.IO
 
 ''' <summary>The main window's jobs, each as the user runs it.</summary>
 Public Class MainTests
-    Private Shared Function WithNames(ParamArray names() As String) As frmMain
-        Dim m = NewMain()
-        For Each n In names
-            m.lvaddname(n, m.lvnames.Items.Count)
-        Next
-        Return m
-    End Function
-
     Private Shared Function Numbers(m As frmMain) As String()
         Return m.lvnames.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToArray()
     End Function
@@ -47,7 +39,7 @@ Public Class MainTests
                                  dlg.bttndone.PerformClick()
                              End Sub)
                    m.AddNamesToolStripMenuItem.PerformClick()
-                   Assert.Equal({"Ann", "Bo"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bo"}, Names(m))
                End Sub)
     End Sub
 
@@ -57,14 +49,14 @@ Public Class MainTests
                    Dim m = WithNames()
                    Clipboard.SetText("Ann" & vbCrLf & "  " & vbCrLf & vbCrLf & "Bo" & vbLf)
                    m.ToolStripMenuItem1.PerformClick()
-                   Assert.Equal({"Ann", "Bo"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bo"}, Names(m))
                    Clipboard.SetText("Cy")
                    Ui.Answer(Sub(f)
                                  DirectCast(f, dlgclipappend).rbappend.Checked = True
                                  Click(f, "OK")
                              End Sub)
                    m.ToolStripMenuItem1.PerformClick()
-                   Assert.Equal({"Ann", "Bo", "Cy"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bo", "Cy"}, Names(m))
                    Ui.Answer(Sub(f) Click(f, "Cancel"))
                    m.ToolStripMenuItem1.PerformClick()
                    Assert.Equal(3, m.lvnames.Items.Count)
@@ -73,7 +65,7 @@ Public Class MainTests
                                  Click(f, "OK")
                              End Sub)
                    m.ToolStripMenuItem1.PerformClick()
-                   Assert.Equal({"Cy"}, StartTests.Names(m))
+                   Assert.Equal({"Cy"}, Names(m))
                    Assert.Equal("1 items", m.Panel2.Text)
                    Clipboard.Clear()
                    Ui.Answer(Press("Oops", "OK"))
@@ -96,7 +88,7 @@ Public Class MainTests
                                                           Click(f, "OK")
                                                       End Sub)
                    m.mnuimport.PerformClick()
-                   Assert.Equal({"Ann", "Bo", "Ann", "Bo", "Cy"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bo", "Ann", "Bo", "Cy"}, Names(m))
                    Ui.Answer(PickFile(file, "Open"), Sub(f) Click(f, "Cancel"))
                    m.mnuimport.PerformClick()
                    Assert.Equal(5, m.lvnames.Items.Count)
@@ -105,7 +97,7 @@ Public Class MainTests
                                                           Click(f, "OK")
                                                       End Sub)
                    m.mnuimport.PerformClick()
-                   Assert.Equal({"Ann", "Bo", "Cy"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bo", "Cy"}, Names(m))
                    Assert.Equal("3 items", m.Panel2.Text)
                End Sub)
     End Sub
@@ -117,7 +109,7 @@ Public Class MainTests
                    m.lvnames.Items(1).Selected = True
                    Ui.Answer(TypeIn("Bob"))
                    m.EditNameToolStripMenuItem.PerformClick()
-                   Assert.Equal({"Ann", "Bob", "Cy"}, StartTests.Names(m))
+                   Assert.Equal({"Ann", "Bob", "Cy"}, Names(m))
 
                    m.mnuselall.PerformClick()
                    Ui.Answer(Sub(f)
@@ -131,7 +123,7 @@ Public Class MainTests
                                  dlg.bttndone.PerformClick()
                              End Sub)
                    m.mnueditnames.PerformClick()
-                   Assert.Equal({"A", "B", "Cy"}, StartTests.Names(m))
+                   Assert.Equal({"A", "B", "Cy"}, Names(m))
                End Sub)
     End Sub
 
@@ -145,11 +137,11 @@ Public Class MainTests
                    Assert.Equal("Smith, John" & Environment.NewLine & "Cher" & Environment.NewLine, Clipboard.GetText())
 
                    m.ToolStripMenuItem4.PerformClick()
-                   Assert.Equal({"John Smith", "Doe Jane", "Cher"}, StartTests.Names(m))
+                   Assert.Equal({"John Smith", "Doe Jane", "Cher"}, Names(m))
 
                    Ui.Answer(Press("Please Confirm", "Yes"))
                    m.RemoveToolStripMenuItem.PerformClick()
-                   Assert.Equal({"Doe Jane"}, StartTests.Names(m))
+                   Assert.Equal({"Doe Jane"}, Names(m))
                    Assert.Equal({"1"}, Numbers(m))
                    Assert.Equal("1 items", m.Panel2.Text)
 
@@ -172,18 +164,18 @@ Public Class MainTests
                    For Each n In {"Bo", "Cy", "Di", "Ed", "Flo"}
                        m.lvaddname(n, m.lvnames.Items.Count)
                    Next
-                   Dim before = StartTests.Names(m)
+                   Dim before = Names(m)
                    Dim start = m.Location
                    For round = 1 To 2
                        m.bttnshuffle.PerformClick()
                        Assert.Equal("Stop", m.bttnshuffle.Text)
                        Dim orders As New HashSet(Of String)
-                       Ui.WaitFor(Function() orders.Add(String.Join(",", StartTests.Names(m))) AndAlso orders.Count > 3)
+                       Ui.WaitFor(Function() orders.Add(String.Join(",", Names(m))) AndAlso orders.Count > 3)
                        Assert.NotEqual(Drawing.SystemColors.Control, m.bttnshuffle.BackColor)
                        m.bttnshuffle.PerformClick()
                        Assert.Equal("Shuffle", m.bttnshuffle.Text)
                        Assert.Equal(Drawing.SystemColors.Control, m.ToolStrip1.BackColor)
-                       Assert.Equal(before.OrderBy(Function(n) n), StartTests.Names(m).OrderBy(Function(n) n))
+                       Assert.Equal(before.OrderBy(Function(n) n), Names(m).OrderBy(Function(n) n))
                        Assert.Equal({"1", "2", "3", "4", "5", "6"}, Numbers(m))
                    Next
                    Assert.True(Math.Abs(m.Location.X - start.X) <= 3)

@@ -53,8 +53,4 @@ Public Class StartTests
                    Assert.Equal("3 items", m.Panel2.Text)
                End Sub)
     End Sub
-
-    Public Shared Function Names(m As frmMain) As String()
-        Return m.lvnames.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray()
-    End Function
 End Class

@@ -169,4 +169,17 @@ Public Module Ui
             keys(&H10) = 0
         End Try
     End Sub
+
+    ''' <summary>A fresh main window holding names.</summary>
+    Public Function WithNames(ParamArray names() As String) As frmMain
+        Dim m = NewMain()
+        For Each n In names
+            m.lvaddname(n, m.lvnames.Items.Count)
+        Next
+        Return m
+    End Function
+
+    Public Function Names(m As frmMain) As String()
+        Return m.lvnames.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).ToArray()
+    End Function
 End Module
