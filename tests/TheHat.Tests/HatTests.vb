@@ -170,10 +170,7 @@ Public Class HatTests
                        Dim lines = Results(h)
                        Ui.Answer(MainTests.PrintFromPreview(h.listprintdoc))
                        h.tsbprint.PerformClick()
-                       Ui.Answer(Sub(f)
-                                     Find(Of ComboBox)(f, Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = file
-                                     Click(f, "Save")
-                                 End Sub)
+                       Ui.Answer(MainTests.PickFile(file, "Save"))
                        h.tsbsave.PerformClick()
                        Assert.Equal(lines, IO.File.ReadAllLines(file))
                        h.tsbclip.PerformClick()

@@ -7,7 +7,7 @@ Public Class MainTests
     End Function
 
     ''' <summary>Answers a file dialog as the user does: types the path and presses its button.</summary>
-    Private Shared Function PickFile(path As String, button As String) As Action(Of Form)
+    Public Shared Function PickFile(path As String, button As String) As Action(Of Form)
         Return Sub(f)
                    Find(Of ComboBox)(f, Function(c) c.DropDownStyle <> ComboBoxStyle.DropDownList).Text = path
                    Click(f, button)
