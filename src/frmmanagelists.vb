@@ -20,6 +20,7 @@ Public Class frmmanagelists
                 ' Menu items are found by Name, which must equal the list name; no match removes
                 ' nothing.
                 .LoadSavedListToolStripMenuItem.DropDownItems.RemoveByKey(selectedlist)
+                lblist.Items.RemoveAt(lblist.SelectedIndex)
                 If My.Settings.savedlists Is Nothing Then My.Settings.savedlists = New StringCollection()
                 With My.Settings.savedlists
                     ' Removes only the first matching entry.

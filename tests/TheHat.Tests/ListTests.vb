@@ -101,6 +101,7 @@ Public Class ListTests
                                  dlg.lblist.SelectedIndex = 0
                                  Ui.Answer(Press("Confirm Delete", "Yes"))
                                  dlg.tsbdel.PerformClick()
+                                 Assert.Empty(dlg.lblist.Items)
                                  dlg.Close()
                              End Sub)
                    m.mnumanagelists.PerformClick()
