@@ -291,7 +291,8 @@ Public Class frmMain
 
     ''' <summary>
     ''' auto = True skips the overwrite prompt; callers use it when re-saving the loaded list under
-    ''' its own name. With an empty savename only the flags and status text at the end are updated.
+    ''' its own name. An empty savename (what Cancel returns) saves nothing and leaves the list's state
+    ''' as it was.
     ''' </summary>
     Private Sub savelist(ByVal savename As String, Optional ByVal auto As Boolean = False, Optional ByVal renaming As Boolean = False)
 
@@ -368,12 +369,12 @@ Public Class frmMain
                 Next
             End With
 
+            lastloadedlist = savename
+            listloaded = True
+            Panel2.Text = lvnames.Items.Count.ToString + " items"
+            Panel1.Text = "List: " & savename
+            listchanged = False
         End If
-        lastloadedlist = savename
-        listloaded = True
-        Panel2.Text = lvnames.Items.Count.ToString + " items"
-        Panel1.Text = "List: " & savename
-        listchanged = False
 
         If LoadSavedListToolStripMenuItem.DropDownItems.Count = 0 Then
             LoadSavedListToolStripMenuItem.Enabled = False ' Disable this menu if none saved yet.

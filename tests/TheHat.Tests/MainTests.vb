@@ -251,6 +251,8 @@ Public Class MainTests
     Public Sub ClosingRemembersTheListAndOffersToSaveChanges()
         Ui.Run(Sub()
                    Dim m = WithNames("Ann", "Bo")
+                   Ui.Answer(TypeIn(""))
+                   m.SaveListAsToolStripMenuItem.PerformClick()
                    m.Close()
                    Assert.Equal({"Ann", "Bo"}, My.Settings.lastlist.Cast(Of String))
                    Assert.Equal("", My.Settings.lastlistloaded)
