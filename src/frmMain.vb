@@ -1011,6 +1011,13 @@ Public Class frmMain
         tthelp.Active = False
     End Sub
 
+    ' OwnerDraw is set, so where the tip is not drawn as a balloon (Mono) only this paints it.
+    Private Sub tthelp_Draw(sender As System.Object, e As System.Windows.Forms.DrawToolTipEventArgs) Handles tthelp.Draw
+        e.DrawBackground()
+        e.DrawBorder()
+        e.DrawText()
+    End Sub
+
     ''' <summary>
     ''' Splits on runs of non-word characters and swaps the first two parts: "Smith, John" becomes
     ''' "John Smith". Parts after the second are dropped: "Smith, John Paul" also becomes "John
