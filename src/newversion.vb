@@ -8,7 +8,7 @@ Public Class newversion
     End Sub
 
     Private Sub bttnupdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bttnupdate.Click
-        Client.DownloadFileAsync(New Uri("http://www.updates.example/download/thehat.exe"), My.Computer.FileSystem.SpecialDirectories.Temp.ToString & "\thehat.exe")
+        Client.DownloadFileAsync(New Uri("https://www.updates.example/download/thehat.exe"), My.Computer.FileSystem.SpecialDirectories.Temp.ToString & "\thehat.exe")
         Cancel_Button.Enabled = False
         bttnupdate.Enabled = False
         Me.Cursor = Cursors.WaitCursor
@@ -29,6 +29,14 @@ Public Class newversion
 
 
     Private Sub Client_DownloadFileCompleted(ByVal sender As Object, ByVal e As System.ComponentModel.AsyncCompletedEventArgs) Handles Client.DownloadFileCompleted
+        If e.Error IsNot Nothing Then
+            ' A failed or cancelled download leaves nothing to install: the user may try again or close.
+            Me.Cursor = Cursors.Default
+            Cancel_Button.Enabled = True
+            bttnupdate.Enabled = True
+            MessageBox.Show("The download failed. The error returned was: """ & e.Error.Message & """", "Download Error", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
+            Exit Sub
+        End If
         ProgressBar1.Value = 100
         Me.Cursor = Cursors.Default
         Dim result As DialogResult = MessageBox.Show("Click OK to close the program and install the new version.", "Download Complete", MessageBoxButtons.OKCancel, MessageBoxIcon.Information)

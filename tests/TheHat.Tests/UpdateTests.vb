@@ -24,6 +24,9 @@ Public Class UpdateTests
             Dim exe = Path.Combine(Ui.Root, "stubs", "UpdateServer", "bin", "Debug", "net48", "UpdateServer.exe")
             server = Process.Start(New ProcessStartInfo("mono", $"""{exe}"" {port} {version} ""{download}""") With {.UseShellExecute = False, .RedirectStandardOutput = True, .RedirectStandardError = True})
             If server.StandardOutput.ReadLine() Is Nothing Then Throw New Exception(server.StandardError.ReadToEnd())
+            ' The stand-in's self-signed certificate is trusted as the user would trust it, and no other.
+            Dim own = New System.Security.Cryptography.X509Certificates.X509Certificate2(server.StandardOutput.ReadLine()).GetCertHashString()
+            ServicePointManager.ServerCertificateValidationCallback = Function(s, c, chain, errors) errors = Security.SslPolicyErrors.None OrElse c.GetCertHashString() = own
         End If
         WebRequest.DefaultWebProxy = New WebProxy("http://127.0.0.1:" & port)
     End Sub
@@ -69,6 +72,28 @@ Public Class UpdateTests
                    Web_update.Main(False)
                End Sub)
         Assert.Equal(File.ReadAllBytes(download), File.ReadAllBytes(target))
+    End Sub
+
+    <Fact>
+    Public Sub FailedDownloadIsReportedAndNothingIsRun()
+        Serve("99.0")
+        Ui.Run(Sub()
+                   NewMain()
+                   Dim nv As newversion = Nothing
+                   Ui.Answer(Sub(f) Click(f, "OK"),
+                             Sub(f)
+                                 nv = DirectCast(f, newversion)
+                                 Dispose()
+                                 Ui.Answer(Sub(err)
+                                               Assert.Equal("Download Error", err.Text)
+                                               Click(err, "OK")
+                                               nv.BeginInvoke(New Action(Sub() If nv.Cancel_Button.Enabled Then Click(nv, "Cancel") Else nv.Close()))
+                                           End Sub)
+                                 nv.bttnupdate.PerformClick()
+                             End Sub)
+                   Web_update.Main(False)
+                   Assert.True(nv.bttnupdate.Enabled)
+               End Sub)
     End Sub
 
     <Fact>
