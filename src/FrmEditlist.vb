@@ -34,11 +34,16 @@ Public Class frmeditlist
                 Exit Sub
             End If
         Next
+        ' Enter inside a line, or a paste, can leave more lines than the key handlers trim.
+        If txtnames.Lines.Count > frmMain.lvnames.SelectedItems.Count Then
+            MessageBox.Show("There are more lines than selected names.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
 
         Dim i As Integer
         For Each item In txtnames.Lines
-            ' Line i goes to the second column of the i-th selected item, so there must be no more
-            ' lines than selected items. With fewer lines the remaining items keep their names.
+            ' Line i goes to the second column of the i-th selected item; the check above keeps the
+            ' lines within the selected items. With fewer lines the remaining items keep their names.
             frmMain.lvnames.SelectedItems(i).SubItems(1).Text = item
             i += 1
         Next

@@ -119,6 +119,10 @@ Public Class MainTests
                                  Ui.Answer(Press("Error", "OK"))
                                  dlg.bttndone.PerformClick()
                                  Assert.True(dlg.Visible)
+                                 dlg.txtnames.Text = "A" & vbCrLf & "B" & vbCrLf & "o" & vbCrLf & "C"
+                                 Ui.Answer(Press("Error", "OK"))
+                                 dlg.bttndone.PerformClick()
+                                 Assert.True(dlg.Visible)
                                  dlg.txtnames.Text = "A" & vbCrLf & "B"
                                  dlg.bttndone.PerformClick()
                              End Sub)
