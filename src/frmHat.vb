@@ -677,9 +677,11 @@ Public Class frmHat
     Private Sub listprintdlg_Load(sender As Object, e As EventArgs) Handles listprintdlg.Load
         HandOnPrintButton(listprintdlg)
     End Sub
+    ' The first row of the next page; 0 again once the last row is printed.
+    Private printnext As Integer
     ''' <summary>
-    ''' All rows are drawn on one page, 30 units apart from the top margin, in hundredths of an
-    ''' inch. Row 3 is drawn at MarginBounds.Top + 60.
+    ''' Rows are drawn 30 units apart from the top margin, in hundredths of an inch. Row 3 is drawn
+    ''' at MarginBounds.Top + 60. Rows below the bottom margin go on the next page.
     ''' </summary>
     Private Sub listprintdoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles listprintdoc.PrintPage
 
@@ -689,10 +691,18 @@ Public Class frmHat
         Dim toppx As Single = e.MarginBounds.Top
 
 
-        For Each li As ListViewItem In lvselnames.Items
+        For i As Integer = printnext To lvselnames.Items.Count - 1
+            If toppx + lineheight > e.MarginBounds.Bottom Then
+                printnext = i
+                e.HasMorePages = True
+                Exit For
+            End If
+            Dim li As ListViewItem = lvselnames.Items(i)
             e.Graphics.DrawString(li.Text & ". " & li.SubItems(1).Text, printFont, Brushes.Black, leftpx, toppx)
             toppx += lineheight
         Next
+        If Not e.HasMorePages Then printnext = 0
+        printFont.Dispose()
     End Sub
 
     Private Sub tsbprint_Click(sender As Object, e As EventArgs) Handles tsbprint.Click

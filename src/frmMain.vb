@@ -523,9 +523,11 @@ Public Class frmMain
         HandOnPrintButton(listprintdlg)
     End Sub
 
+    ' The first row of the next page; 0 again once the last row is printed.
+    Private printnext As Integer
     ''' <summary>
-    ''' Draws "position. name" at 30 units (hundredths of an inch) per line, all on one page because
-    ''' HasMorePages is never set. A 9-inch-tall margin area fits 30 lines.
+    ''' Draws "position. name" at 30 units (hundredths of an inch) per line. A 9-inch-tall margin
+    ''' area fits 30 lines; the rows after those go on the next page.
     ''' </summary>
     Private Sub listprintdoc_PrintPage(ByVal sender As Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles listprintdoc.PrintPage
         Dim pf As New Font("Arial", 16, FontStyle.Regular)
@@ -536,10 +538,18 @@ Public Class frmMain
         iLeft = e.MarginBounds.Left
         iTop = e.MarginBounds.Top
 
-        For Each itm As ListViewItem In lvnames.Items
+        For i As Integer = printnext To lvnames.Items.Count - 1
+            If iTop + iLineHeight > e.MarginBounds.Bottom Then
+                printnext = i
+                e.HasMorePages = True
+                Exit For
+            End If
+            Dim itm As ListViewItem = lvnames.Items(i)
             e.Graphics.DrawString(itm.Text & ". " & itm.SubItems(1).Text, pf, Brushes.Black, iLeft, iTop)
             iTop += iLineHeight
         Next
+        If Not e.HasMorePages Then printnext = 0
+        pf.Dispose()
     End Sub
 
     Private Sub AddNamesToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AddNamesToolStripMenuItem.Click

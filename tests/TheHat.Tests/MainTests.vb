@@ -195,6 +195,9 @@ Public Class MainTests
                    Ui.Answer(Press("Not Enough Names", "OK"))
                    m.tsbprint.PerformClick()
                    m.lvaddname("Bo", 1)
+                   For i = 3 To 40
+                       m.lvaddname("N" & i, i - 1)
+                   Next
                    Ui.Answer(PrintFromPreview(m.listprintdoc))
                    m.tsbprint.PerformClick()
                End Sub)
@@ -207,6 +210,9 @@ Public Class MainTests
         Dim text = Process.Start(New ProcessStartInfo("pdftotext", $"""{pdf}"" -") With {.UseShellExecute = False, .RedirectStandardOutput = True}).StandardOutput.ReadToEnd()
         Assert.Contains("1. Ann", text)
         Assert.Contains("2. Bo", text)
+        ' A page holds about 30 rows, so the last ones go on a second page.
+        Assert.Contains("40. N40", text)
+        Assert.Contains(vbFormFeed, text.TrimEnd(vbFormFeed.ToCharArray()))
     End Sub
 
     <Fact>
