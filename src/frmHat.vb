@@ -159,8 +159,9 @@ Public Class frmHat
     ''' thread can't change names while the first is still using it.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles bttnpick.Click
-        ' Clears any scroll extent left over from a long previous result.
+        ' Clears any scroll extent left over from a long previous result, in either panel.
         pnlname.AutoScrollMinSize = pnlname.Size
+        pnlname2.AutoScrollMinSize = pnlname2.Size
 
         If names.Count <> 0 Then
             numnames = nud.Value
@@ -420,16 +421,18 @@ Public Class frmHat
 
         lblname.Text = lblname.Text & newchar
         ' Once the text is taller than the panel, the label is narrowed by the scroll bar width
-        ' and the panel is scrolled to the bottom, so the newest characters stay visible.
-        If lblname.Height > pnlname.Height Then
-            lblname.MaximumSize = New Size(pnlname.Width - SystemInformation.VerticalScrollBarWidth, 0)
-            lblname.Location = New Point(0, pnlname.Height - lblname.Height)
-            pnlname.AutoScrollMinSize = lblname.Size
-            pnlname.VerticalScroll.Value = lblname.Height - pnlname.Height
+        ' and the panel is scrolled to the bottom, so the newest characters stay visible. The
+        ' panel is the one the label is in: pnlname for the chest, pnlname2 for the hat.
+        Dim pnl As Panel = lblname.Parent
+        If lblname.Height > pnl.Height Then
+            lblname.MaximumSize = New Size(pnl.Width - SystemInformation.VerticalScrollBarWidth, 0)
+            lblname.Location = New Point(0, pnl.Height - lblname.Height)
+            pnl.AutoScrollMinSize = lblname.Size
+            pnl.VerticalScroll.Value = lblname.Height - pnl.Height
         Else
 
-            Dim ptl As New Point With {.X = pnlname.Width / 2 - lblname.Width / 2, _
-            .Y = (pnlname.Height / 2 - lblname.Height / 2)}
+            Dim ptl As New Point With {.X = pnl.Width / 2 - lblname.Width / 2, _
+            .Y = (pnl.Height / 2 - lblname.Height / 2)}
 
             lblname.Location = ptl
         End If
@@ -506,7 +509,9 @@ Public Class frmHat
         ' A Bitmap can't be created with a zero width or height, so a result that rounds down to 0
         ' leaves the current image as it is.
         If new_size.Width > 0 And new_size.Height > 0 Then
+            Dim old As Image = pichat.Image
             pichat.Image = New Bitmap(img, new_size)
+            If old IsNot Nothing Then old.Dispose()
         End If
 
 
@@ -607,7 +612,6 @@ Public Class frmHat
                                         MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                     End Try
                             End Select
-                            player.Play()
                         End If
                         ptl.X += 5
                     Else
@@ -811,11 +815,11 @@ Public Class frmHat
         End If
 
         If lblname.Height > pnlname2.Height Then
-            lblname.MaximumSize = New Size(pnlname.Width - SystemInformation.VerticalScrollBarWidth, 0)
-            lblloc.X = 0 : lblloc.Y = pnlname.Height - lblname.Height
+            lblname.MaximumSize = New Size(pnlname2.Width - SystemInformation.VerticalScrollBarWidth, 0)
+            lblloc.X = 0 : lblloc.Y = pnlname2.Height - lblname.Height
             lblname.Location = lblloc
-            pnlname.AutoScrollMinSize = lblname.Size
-            pnlname.VerticalScroll.Value = lblname.Height - pnlname2.Height
+            pnlname2.AutoScrollMinSize = lblname.Size
+            pnlname2.VerticalScroll.Value = lblname.Height - pnlname2.Height
         Else
             ptl = New Point With {.X = pnlname2.Width / 2 - lblname.Width / 2, _
                         .Y = (pnlname2.Height / 2 - lblname.Height / 2)}
