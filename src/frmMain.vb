@@ -689,11 +689,11 @@ Public Class frmMain
                     For Each latest In lines
                         If String.IsNullOrEmpty(latest.Trim) = False AndAlso String.IsNullOrWhiteSpace(latest) = False Then lvaddname(latest, lvnames.Items.Count)
                     Next
+                    ' Only the path for a non-empty list marks changes, and only when the paste was
+                    ' not cancelled; pasting into an empty list does not set listchanged.
+                    If listloaded = True Then listchanged = True
                 End If
                 dlg = Nothing
-                ' Only the path for a non-empty list marks changes; pasting into an empty list
-                ' does not set listchanged.
-                If listloaded = True Then listchanged = True
             End If
             Panel2.Text = lvnames.Items.Count.ToString + " items"
         End If
@@ -776,6 +776,7 @@ Public Class frmMain
             If list.Text = lastloadedlist Then
                 Panel1.Text = "List:"
                 lastloadedlist = ""
+                listloaded = False
             End If
         End If
 

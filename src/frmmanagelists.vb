@@ -38,6 +38,7 @@ Public Class frmmanagelists
                 If selectedlist = .lastloadedlist Then
                     .Panel1.Text = "List:"
                     .lastloadedlist = ""
+                    .listloaded = False
                 End If
             End If
         End With
