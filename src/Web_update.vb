@@ -57,12 +57,13 @@ Friend Class Web_update
             ' 15000 ms is 15 seconds. Any failure is swallowed, leaving nwversion Nothing for
             ' bgwdone to mark.
             w.Timeout = 15000
-            Dim r As IO.Stream = w.GetResponse.GetResponseStream() 'get response
-            Dim s As New IO.StreamReader(r)
+            ' Using closes the response stream, and with it the response, also when reading fails.
+            Using r As IO.Stream = w.GetResponse.GetResponseStream() 'get response
+                Dim s As New IO.StreamReader(r)
 
-            nwversion = s.ReadToEnd
-            s.Close()
-            r.Close()
+                nwversion = s.ReadToEnd
+                s.Close()
+            End Using
         Catch
 
         End Try
