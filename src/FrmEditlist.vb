@@ -27,7 +27,7 @@ Public Class frmeditlist
     End Sub
 
 
-    Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles bttndone.Click
+    Private Sub bttndone_Click(sender As System.Object, e As System.EventArgs) Handles bttndone.Click
         For Each name As String In txtnames.Lines
             If String.IsNullOrEmpty(name.Trim) Then
                 MessageBox.Show("No blank lines allowed.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)

@@ -158,7 +158,7 @@ Public Class frmHat
     ''' Starts one draw. The button stays disabled until the animation ends, so a second worker
     ''' thread can't change names while the first is still using it.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles bttnpick.Click
+    Private Sub bttnpick_Click(sender As Object, e As EventArgs) Handles bttnpick.Click
         ' Clears any scroll extent left over from a long previous result, in either panel.
         pnlname.AutoScrollMinSize = pnlname.Size
         pnlname2.AutoScrollMinSize = pnlname2.Size
@@ -407,7 +407,7 @@ Public Class frmHat
     ''' Reveals nms one character per tick, like typing. Mid is 1-based, so num is raised before it
     ''' is read.
     ''' </summary>
-    Private Sub Timer3_Tick(sender As Object, e As EventArgs) Handles tmrtype.Tick
+    Private Sub tmrtype_Tick(sender As Object, e As EventArgs) Handles tmrtype.Tick
         Static num As Integer
 
         If thrd.ThreadState = Threading.ThreadState.Running Then

@@ -23,7 +23,7 @@ Public Class frmMain
     ''' Drawing needs at least 2 names. The main form hides while frmHat is modal. Disposing the
     ''' default instance afterwards means the next reference to frmHat builds a fresh form.
     ''' </summary>
-    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbhat.Click
+    Private Sub tsbhat_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tsbhat.Click
         'Open hat window.
         If lvnames.Items.Count <= 1 Then
             MessageBox.Show("Please add at least 2 names to the list before doing this.", "Not Enough Names", MessageBoxButtons.OK, MessageBoxIcon.Information)
@@ -41,7 +41,7 @@ Public Class frmMain
 
     ''' <summary>
     ''' A loaded list is remembered by name only. Otherwise the names themselves go into lastlist
-    ''' and lastlistloaded is blanked, because Form1_Load checks lastlistloaded first and falls back
+    ''' and lastlistloaded is blanked, because frmMain_Load checks lastlistloaded first and falls back
     ''' to lastlist only when it is empty.
     ''' </summary>
     Private Sub frmMain_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
@@ -85,7 +85,7 @@ Public Class frmMain
         End If
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmMain_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         '' Upgrade settings on new versions.
 

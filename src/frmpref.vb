@@ -111,7 +111,7 @@ Public Class frmpref
 
     End Sub
 
-    Private Sub TrackBar1_Scroll(sender As System.Object, e As System.EventArgs) Handles fontsztrackbar.Scroll
+    Private Sub fontsztrackbar_Scroll(sender As System.Object, e As System.EventArgs) Handles fontsztrackbar.Scroll
         lblsample.Font = New Font("ChocolateBox", CSng(fontsztrackbar.Value), FontStyle.Bold)
     End Sub
 
