@@ -293,8 +293,6 @@ Public Class frmHat
     End Sub
 
     Private Sub frmHat_Load(sender As Object, e As EventArgs) Handles Me.Load
-        Const fback As Boolean = True
-
         Me.Icon = frmMain.Icon
         ' picktheme must be 0, 1 or 2 or this index is out of range. Setting Checked raises that
         ' item's CheckedChanged handler, which already applies the theme, and the Select below
@@ -311,7 +309,7 @@ Public Class frmHat
             Select Case .Checked
                 Case False
                     .Image = My.Resources.soundon
-                Case fback
+                Case True
                     .Image = My.Resources.soundoff
             End Select
         End With
@@ -648,13 +646,10 @@ Public Class frmHat
     ''' Muting stops both the sound effects and the music.
     ''' </summary>
     Private Sub tsbmute_CheckedChanged(sender As Object, e As EventArgs) Handles tsbmute.CheckedChanged
-        Const sndback As Boolean = True
-        Const sndmuteback As Boolean = False
-
         With tsbmute
             My.Settings.pickmute = .Checked
             Select Case .Checked
-                Case sndmuteback
+                Case False
                     .Image = My.Resources.soundon
                     If My.Settings.drawmusic = False Then
                         Exit Sub
@@ -670,7 +665,7 @@ Public Class frmHat
 
                     wmp.settings.setMode("loop", True)
                     wmp.Ctlcontrols.play()
-                Case sndback
+                Case True
                     .Image = My.Resources.soundoff
                     If Not IsNothing(player) Then player.Stop()
                     wmp.Ctlcontrols.stop()
@@ -1013,14 +1008,13 @@ Public Class frmHat
     Private Sub tsbmusic_Click(sender As Object, e As EventArgs) Handles tsbmusic.Click
         My.Settings.drawmusic = tsbmusic.Checked
         My.Settings.Save()
-        Const status As Boolean = True
 
         Select Case tsbmusic.Checked
             Case False
 
                 wmp.Ctlcontrols.stop()
 
-            Case status
+            Case True
                 Dim song As String = ""
                 Select Case theme
                     Case 0
