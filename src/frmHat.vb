@@ -76,8 +76,7 @@ Public Class frmHat
                                 player.SoundLocation = Application.StartupPath & "\sounds\splatter.wav"
                                 player.Play()
                             Catch ex As Exception
-                                Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                                MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End Try
                         End If
                     Case 2
@@ -102,8 +101,7 @@ Public Class frmHat
                                 player.SoundLocation = Application.StartupPath & "\sounds\cymbal.wav"
                                 player.Play()
                             Catch ex As Exception
-                                Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                                MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End Try
                         End If
                     Case 1
@@ -113,8 +111,7 @@ Public Class frmHat
                                 player.SoundLocation = Application.StartupPath & "\sounds\splatter.wav"
                                 player.Play()
                             Catch ex As Exception
-                                Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                                MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End Try
                         End If
                     Case 2
@@ -124,8 +121,7 @@ Public Class frmHat
                                 player.SoundLocation = Application.StartupPath & "\sounds\pirate.wav"
                                 player.Play()
                             Catch ex As Exception
-                                Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                                MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                             End Try
                         End If
                 End Select
@@ -191,8 +187,7 @@ Public Class frmHat
                             ' The drumroll loops until tmrtype stops it before the cymbal plays.
                             player.PlayLooping()
                         Catch ex As Exception
-                            Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                            MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                 Case 1
@@ -202,8 +197,7 @@ Public Class frmHat
                             player.SoundLocation = Application.StartupPath & "\sounds\whistle.wav"
                             player.Play()
                         Catch ex As Exception
-                            Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                            MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
                 Case 2
@@ -213,8 +207,7 @@ Public Class frmHat
                             player.SoundLocation = Application.StartupPath & "\sounds\coindraw.wav"
                             player.Play()
                         Catch ex As Exception
-                            Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                            MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     End If
 
@@ -347,8 +340,7 @@ Public Class frmHat
                         wmp.settings.setMode("loop", True)
                         wmp.Ctlcontrols.play()
                     Catch ex As Exception
-                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
 
@@ -363,8 +355,7 @@ Public Class frmHat
                         wmp.settings.setMode("loop", True)
                         wmp.Ctlcontrols.play()
                     Catch ex As Exception
-                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
 
@@ -380,8 +371,7 @@ Public Class frmHat
                         wmp.settings.setMode("loop", True)
                         wmp.Ctlcontrols.play()
                     Catch ex As Exception
-                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
         End Select
@@ -446,8 +436,7 @@ Public Class frmHat
                             player.SoundLocation = Application.StartupPath & "\sounds\cymbal.wav"
                             player.Play()
                         Catch ex As Exception
-                            Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                            MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                     Case 2
                         Try
@@ -455,8 +444,7 @@ Public Class frmHat
                             player.SoundLocation = Application.StartupPath & "\sounds\pirate.wav"
                             player.Play()
                         Catch ex As Exception
-                            Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                            MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                            MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         End Try
                 End Select
             End If
@@ -540,8 +528,7 @@ Public Class frmHat
                         player.SoundLocation = Application.StartupPath & "\sounds\ticketsin.wav"
                         player.Play()
                     Catch ex As Exception
-                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
             Case 1
@@ -551,8 +538,7 @@ Public Class frmHat
                         player.SoundLocation = Application.StartupPath & "\sounds\shellsin.wav"
                         player.Play()
                     Catch ex As Exception
-                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
             Case 2
@@ -562,8 +548,7 @@ Public Class frmHat
                         player.SoundLocation = Application.StartupPath & "\sounds\coinsin.wav"
                         player.Play()
                     Catch ex As Exception
-                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End Try
                 End If
         End Select
@@ -590,24 +575,21 @@ Public Class frmHat
                                         player.SoundLocation = Application.StartupPath & "\sounds\hatshake.wav"
                                         player.Play()
                                     Catch ex As Exception
-                                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                     End Try
                                 Case 1
                                     Try
                                         player.SoundLocation = Application.StartupPath & "\sounds\bucketshake.wav"
                                         player.Play()
                                     Catch ex As Exception
-                                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                     End Try
                                 Case 2
                                     Try
                                         player.SoundLocation = Application.StartupPath & "\sounds\chestshake.wav"
                                         player.Play()
                                     Catch ex As Exception
-                                        Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                                        MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                                        MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                                     End Try
                             End Select
                         End If
@@ -914,8 +896,7 @@ Public Class frmHat
                     wmp.settings.setMode("loop", True)
                     wmp.Ctlcontrols.play()
                 Catch ex As Exception
-                    Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                    MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
             pnlname.Visible = False
@@ -956,8 +937,7 @@ Public Class frmHat
                     wmp.settings.setMode("loop", True)
                     wmp.Ctlcontrols.play()
                 Catch ex As Exception
-                    Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                    MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
             pnlname.Visible = False
@@ -982,8 +962,7 @@ Public Class frmHat
                     wmp.settings.setMode("loop", True)
                     wmp.Ctlcontrols.play()
                 Catch ex As Exception
-                    Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                    MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
             End If
             pnlname.Visible = False
@@ -1032,8 +1011,7 @@ Public Class frmHat
                     ' True, that handler sets the same URL and starts it again.
                     My.Settings.pickmute = False : tsbmute.Checked = False
                 Catch ex As Exception
-                    Dim err() As String = {"There was an error playing the sound. The error returned was: ", ex.Message, Environment.NewLine, Environment.NewLine, "You should re-install the program or disable sounds."}
-                    MessageBox.Show(String.Concat(err), "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                    MessageBox.Show("There was an error playing the sound. The error returned was: " & ex.Message & Environment.NewLine & Environment.NewLine & "You should re-install the program or disable sounds.", "Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                 End Try
         End Select
     End Sub
