@@ -1,8 +1,6 @@
 Option Explicit On
 Option Infer Off
 
-Imports System.Windows.Forms.ListView
-Imports System.IO.TextReader
 Imports System.IO
 
 Public Class frmHat
@@ -255,14 +253,14 @@ Public Class frmHat
             ' Joining rule: one name gives "A", two give "A and B", and three or more give "A, B,
             ' and C".
             If I = System.Convert.ToInt32(numnames) And numnames = 1 Then
-                nms.Append(names(num).ToString)
+                nms.Append(names(num))
             ElseIf I = System.Convert.ToInt32(numnames) Then
-                nms.Append("and " & names(num).ToString)
+                nms.Append("and " & names(num))
             Else
                 If numnames = 2 Then
-                    nms.Append(names(num).ToString & " ")
+                    nms.Append(names(num) & " ")
                 Else
-                    nms.Append(names(num).ToString & ", ")
+                    nms.Append(names(num) & ", ")
                 End If
             End If
 
@@ -620,7 +618,6 @@ Public Class frmHat
             fixratio(img & "in" & frm)
             frm += 1
         End If
-        Exit Sub
     End Sub
 
     ''' <summary>
@@ -784,7 +781,6 @@ Public Class frmHat
     Private Sub tmrsplash_Tick(sender As Object, e As EventArgs) Handles tmrsplash.Tick
         Static frm As Integer
         Dim ptl As Point
-        Dim maxlbl As Size
         Dim lblloc As Point
 
         If frm = 0 Then
@@ -881,7 +877,6 @@ Public Class frmHat
     ''' </summary>
     Private Sub mnuthemehat_CheckedChanged(sender As Object, e As EventArgs) Handles mnuthemehat.CheckedChanged
         Dim mnu As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
-        Dim mnucurrent As ToolStrip = DirectCast(sender, ToolStripMenuItem).GetCurrentParent()
         If mnu.Checked Then
             CheckMenuItem(mnutheme, mnu)
             theme = 0
@@ -920,7 +915,6 @@ Public Class frmHat
 
     Private Sub mnuthemechest_CheckedChanged(sender As Object, e As EventArgs) Handles mnuthemechest.CheckedChanged
         Dim mnu As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
-        Dim mnucurrent As ToolStrip = DirectCast(sender, ToolStripMenuItem).GetCurrentParent()
         If mnu.Checked Then
             CheckMenuItem(mnutheme, mnu)
             theme = 2
@@ -948,7 +942,6 @@ Public Class frmHat
 
     Private Sub mnuthemebucket_CheckedChanged(sender As Object, e As EventArgs) Handles mnuthemebucket.CheckedChanged
         Dim mnu As ToolStripMenuItem = DirectCast(sender, ToolStripMenuItem)
-        Dim mnucurrent As ToolStrip = DirectCast(sender, ToolStripMenuItem).GetCurrentParent()
         If mnu.Checked Then
             CheckMenuItem(mnutheme, mnu)
             theme = 1
