@@ -4,7 +4,7 @@ Public Class frmeditlist
     Private Sub txtnames_KeyDown(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtnames.KeyDown
         If txtnames.Lines.Count > maxlines Then
             ' Dropping trailing line breaks removes the empty line that Enter just added.
-            txtnames.Text = txtnames.Text.TrimEnd(Convert.ToChar(13), Convert.ToChar(10))
+            txtnames.Text = txtnames.Text.TrimEnd(ControlChars.Cr, ControlChars.Lf)
             txtnames.SelectionStart = 0
             e.Handled = True
         End If
@@ -12,7 +12,7 @@ Public Class frmeditlist
 
     Private Sub txtnames_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtnames.KeyPress
         If txtnames.Lines.Count > maxlines Then
-            txtnames.Text = txtnames.Text.TrimEnd(Convert.ToChar(13), Convert.ToChar(10))
+            txtnames.Text = txtnames.Text.TrimEnd(ControlChars.Cr, ControlChars.Lf)
             txtnames.SelectionStart = 0
             e.Handled = True
         End If
@@ -20,7 +20,7 @@ Public Class frmeditlist
 
     Private Sub txtnames_KeyUp(sender As Object, e As System.Windows.Forms.KeyEventArgs) Handles txtnames.KeyUp
         If txtnames.Lines.Count > maxlines Then
-            txtnames.Text = txtnames.Text.TrimEnd(Convert.ToChar(13), Convert.ToChar(10))
+            txtnames.Text = txtnames.Text.TrimEnd(ControlChars.Cr, ControlChars.Lf)
             txtnames.SelectionStart = 0
             e.Handled = True
         End If

@@ -608,7 +608,7 @@ Public Class frmMain
         Dim m As New ToolStripMenuItem(newname, Nothing, AddressOf loadlist)
 
         ' Add new item then remove the old one once replacement is added (insert is on all our menu items).
-        Dim i As Integer = LoadSavedListToolStripMenuItem.DropDownItems.IndexOf((CType(list, ToolStripItem)))
+        Dim i As Integer = LoadSavedListToolStripMenuItem.DropDownItems.IndexOf(list)
 
         With LoadSavedListToolStripMenuItem
 
@@ -1074,9 +1074,8 @@ Public Class frmMain
 
             'Trim trailing CrLf
             Dim s As String = nms.ToString
-            ' Character 13 is CR and 10 is LF; trimming them leaves no empty last line in the
-            ' editor.
-            s = s.TrimEnd(Convert.ToChar(13), Convert.ToChar(10))
+            ' This leaves no empty last line in the editor.
+            s = s.TrimEnd(ControlChars.Cr, ControlChars.Lf)
 
             frmEditList.txtnames.Text = s
             frmEditList.txtnames.SelectionStart = 0
