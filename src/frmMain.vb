@@ -960,9 +960,7 @@ Public Class frmMain
 
             With ToolStrip1
 
-                ' Items(4) is tsbadd in the toolstrip order (hat, separator, list menu, separator,
-                ' add). Reordering the toolstrip moves the arrow off the Add button.
-                tp.X = .Items(4).Bounds.Right - .Items(4).Bounds.Width / 2 'bounds.x is relative to toolstrip, must add this to our X
+                tp.X = tsbadd.Bounds.Right - tsbadd.Bounds.Width / 2 'bounds.x is relative to toolstrip, must add this to our X
 
                 Dim op As Point = Me.PointToScreen(Me.ClientRectangle.Location) 'get coordidinates of client rect in relation to screen
                 tsLoc.Y = (op.Y) - Me.Top 'correct for form title bar. Assumse no menubar.
